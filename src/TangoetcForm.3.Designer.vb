@@ -1,0 +1,52 @@
+Partial Class tangoetcForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 辞書１段MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書２段MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書３段MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents List複選択３ As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択２ As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択３B As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択２B As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択３C As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択２C As System.Windows.Forms.ListBox
+    Friend WithEvents 最前面MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button選択3 As System.Windows.Forms.Button
+    Friend WithEvents Button選択2 As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集3 As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集2 As System.Windows.Forms.Button
+    Friend WithEvents Button選択3B As System.Windows.Forms.Button
+    Friend WithEvents Button選択2B As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集3B As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集2B As System.Windows.Forms.Button
+    Friend WithEvents Button選択3C As System.Windows.Forms.Button
+    Friend WithEvents Button選択2C As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集3C As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集2C As System.Windows.Forms.Button
+    Friend WithEvents シーン１MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン２MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン３MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents アプリMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents アプリ名一覧MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 選択方法MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 上下キーMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 貼付方法MenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
