@@ -7,7 +7,7 @@ Partial Public Class tangoetcForm
     Inherits System.Windows.Forms.Form
 
     '移動または複写操作
-    Dim JisyoIdo() As Integer
+    Dim JisyoIdo(2) As Integer
     ''' <summary>
     ''' True means move, which swaps the two dictionaries. False means copy, which overwrites the
     ''' destination.

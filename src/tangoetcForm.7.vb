@@ -6,7 +6,7 @@ Partial Public Class tangoetcForm
     ''' the header in column 0 and the items after it. It then sets the thirty buttons' text from
     ''' the headers.
     ''' </summary>
-    Private Sub 辞書読込() '辞書リスト上書き表示
+    Friend Sub 辞書読込() '辞書リスト上書き表示
         Dim I, J, K, M As Integer
         Dim ArrFile(6100) As String
         I = 0 '0

@@ -1,0 +1,91 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's forms on one UI thread, as the program does, and answers their message
+''' boxes: each is recorded as "caption:text" and answered with the next queued answer, else with
+''' its first button.
+''' </summary>
+Public Module Gui
+
+    Public ReadOnly Shown As New List(Of String)
+    Public ReadOnly Answers As New Queue(Of DialogResult)
+    Private Anchor As Control
+
+    Private Sub Begin()
+        If Anchor IsNot Nothing Then Return
+        Dim Ready As New ManualResetEvent(False)
+        Dim UiThread As New Thread(
+            Sub()
+                Anchor = New Control()
+                Dim Handle = Anchor.Handle
+                Dim Clock As New System.Windows.Forms.Timer With {.Interval = 30}
+                AddHandler Clock.Tick, AddressOf Answer
+                Clock.Start()
+                Ready.Set()
+                Application.Run()
+            End Sub)
+        UiThread.SetApartmentState(ApartmentState.STA)
+        UiThread.IsBackground = True
+        UiThread.Start()
+        Ready.WaitOne()
+    End Sub
+
+    ''' <summary>
+    ''' Runs Action on the UI thread and waits for it, message boxes answered on the way.
+    ''' </summary>
+    Public Sub Run(ByVal Action As Action)
+        Begin()
+        Anchor.Invoke(Action)
+    End Sub
+
+    ''' <summary>
+    ''' The program's main window, its default instance; touch it only inside Run.
+    ''' </summary>
+    Public ReadOnly Property Main As TangoNet.tangoetcForm
+        Get
+            Return TangoNet.My.MyProject.Forms.tangoetcForm
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The folder of settings and dictionaries, ~/単語etcNet.
+    ''' </summary>
+    Public ReadOnly Property Folder As String
+        Get
+            Return Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "/単語etcNet"
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Starts the program as My.Application does, showing the main window; Fresh starts it as a
+    ''' new user would, with no settings or dictionaries. The settings array starts empty, as in a
+    ''' new process.
+    ''' </summary>
+    Public Sub Start(Optional ByVal Fresh As Boolean = False)
+        If Fresh AndAlso Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        Array.Clear(TangoNet.KankyoSettei, 0, TangoNet.KankyoSettei.Length)
+        Shown.Clear()
+        Answers.Clear()
+        Run(Sub() Main.Show())
+    End Sub
+
+    Public Sub Quit()
+        Run(Sub() Main.Close())
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        Const Hidden = BindingFlags.NonPublic Or BindingFlags.Instance
+        For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Box.GetType().Name = "MessageBoxForm" AndAlso Box.Visible Then
+                Shown.Add(Box.Text & ":" & Box.GetType().GetField("msgbox_text", Hidden).GetValue(Box))
+                If Answers.Count > 0 Then
+                    Box.GetType().GetMethod(Answers.Dequeue().ToString() & "Click", Hidden).Invoke(Box, {Box, EventArgs.Empty})
+                Else
+                    CType(Box.GetType().GetField("buttons", Hidden).GetValue(Box), Button())(0).PerformClick()
+                End If
+            End If
+        Next
+    End Sub
+
+End Module
