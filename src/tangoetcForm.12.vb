@@ -28,9 +28,6 @@ Partial Public Class tangoetcForm
             Case MouseButtons.Right
                 '右クリックの場合
                 Me.TopMost = False
-                ' The form is disabled while the input box is open and enabled again at the end of
-                ' this branch.
-                Me.Enabled = False
 
                 ' Renaming goes on only when PassWord equals the three parts joined as strings.
                 If PassWord <> (PassS + PassY + PassM) Then
@@ -45,6 +42,9 @@ Partial Public Class tangoetcForm
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
+                ' Once both checks pass, the form is disabled while the input box is open and enabled
+                ' again at the end of this branch.
+                Me.Enabled = False
 
                 ' The Tag of each scene item picks the case: tag n edits SeenName(n - 1) and
                 ' TangListn.dat. The five cases differ only in these numbers, so a change to one

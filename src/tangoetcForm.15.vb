@@ -1,6 +1,20 @@
 Partial Public Class tangoetcForm
     Inherits System.Windows.Forms.Form
 
+    Private Loaded As Boolean
+
+    ''' <summary>
+    ''' Load runs once, at the start. Mono raises it again whenever the window is recreated, as a
+    ''' change of ShowInTaskbar does each time a dialog opens or closes.
+    ''' </summary>
+    Protected Overrides Sub OnLoad(ByVal e As System.EventArgs)
+        If Loaded Then
+            Exit Sub
+        End If
+        Loaded = True
+        MyBase.OnLoad(e)
+    End Sub
+
     ''' <summary>
     ''' Fills the nine lists from TangMemo, each from the dictionary its SentakuNo… value names.
     ''' </summary>

@@ -111,7 +111,7 @@ Partial Public Class tangoetcForm
             If KensakuMoji(No) <> "★★★★★★★★★★★★★★★★★★★★" Then
                 Try
                     AppActivate(KensakuMoji(No))
-                Catch ex As Exception
+                Catch ex As ArgumentException
                     Continue For
                 End Try
                 If Not HaritukeUMUChk Then

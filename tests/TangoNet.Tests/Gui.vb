@@ -11,6 +11,10 @@ Public Module Gui
     Public ReadOnly Shown As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
     Private Anchor As Control
+    ''' <summary>
+    ''' The licence parts as a new process holds them, before any start decodes them.
+    ''' </summary>
+    Private ReadOnly Parts As String() = {TangoNet.PassS, TangoNet.PassY, TangoNet.PassM}
 
     Private Sub Begin()
         If Anchor IsNot Nothing Then Return
@@ -59,19 +63,37 @@ Public Module Gui
 
     ''' <summary>
     ''' Starts the program as My.Application does, showing the main window; Fresh starts it as a
-    ''' new user would, with no settings or dictionaries. The settings array starts empty, as in a
-    ''' new process.
+    ''' new user would, with no settings or dictionaries. The settings array and the licence parts
+    ''' start as in a new process.
     ''' </summary>
     Public Sub Start(Optional ByVal Fresh As Boolean = False)
         If Fresh AndAlso Directory.Exists(Folder) Then Directory.Delete(Folder, True)
         Array.Clear(TangoNet.KankyoSettei, 0, TangoNet.KankyoSettei.Length)
+        TangoNet.PassS = Parts(0)
+        TangoNet.PassY = Parts(1)
+        TangoNet.PassM = Parts(2)
         Shown.Clear()
         Answers.Clear()
         Run(Sub() Main.Show())
     End Sub
 
+    ''' <summary>
+    ''' Closes the main window as 終了 does, and any window a test left open.
+    ''' </summary>
     Public Sub Quit()
-        Run(Sub() Main.Close())
+        Run(Sub()
+                Main.Close()
+                For Each Left As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    Left.Close()
+                Next
+            End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A click of the given mouse button on Target, raised through its own OnMouseUp.
+    ''' </summary>
+    Public Sub MouseUp(ByVal Target As Object, ByVal Button As MouseButtons)
+        Target.GetType().GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {New MouseEventArgs(Button, 1, 5, 5, 0)})
     End Sub
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
@@ -89,3 +111,18 @@ Public Module Gui
     End Sub
 
 End Module
+
+''' <summary>
+''' Each test starts the program as a new user would and closes it afterwards.
+''' </summary>
+Public MustInherit Class ProgramTest
+    Implements IDisposable
+
+    Protected Sub New()
+        Gui.Start(Fresh:=True)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Gui.Quit()
+    End Sub
+End Class

@@ -1,10 +1,10 @@
 Imports System.Drawing
 
 Public Class StartTests
+    Inherits ProgramTest
 
     <Fact>
     Public Sub FreshStartCopiesTheDefaultDictionariesAndShowsThem()
-        Gui.Start(Fresh:=True)
         Gui.Run(Sub()
                     Assert.All({1, 2, 3, 4, 5}, Sub(n) Assert.True(File.Exists(Gui.Folder & "/TangList" & n & ".dat")))
                     Assert.Contains("情報:体験版です。" & vbCr & "各種制限があります。", Gui.Shown)
@@ -15,12 +15,10 @@ Public Class StartTests
                     Assert.Equal(Color.FromArgb(230, 255, 255), Main.Button1.BackColor)
                     Assert.Equal(Color.FromKnownColor(KnownColor.Control), Main.Button2.BackColor)
                 End Sub)
-        Gui.Quit()
     End Sub
 
     <Fact>
     Public Sub SettingsWrittenOnClosingAreReadAtTheNextStart()
-        Gui.Start(Fresh:=True)
         Gui.Run(Sub() Main.グループＡＢＣMenuItem.PerformClick())
         Gui.Quit()
         Assert.True(File.Exists(Gui.Folder & "/ＴＡＮＧ環境設定.dat"))
@@ -33,7 +31,6 @@ Public Class StartTests
                     Assert.Equal("一太郎", TangoNet.KensakuMoji(3))
                     Assert.EndsWith("単語etcNet", TangoNet.DATADRIVE)
                 End Sub)
-        Gui.Quit()
     End Sub
 
 End Class
