@@ -4,7 +4,7 @@ Imports System.Threading
 ''' <summary>
 ''' Runs the program's forms on one UI thread, as the program does, and answers their message
 ''' boxes: each is recorded as "caption:text" and answered with the next queued answer, else with
-''' its first button.
+''' its first button. A file dialog is recorded by its title and cancelled.
 ''' </summary>
 Public Module Gui
 
@@ -106,6 +106,9 @@ Public Module Gui
                 Else
                     CType(Box.GetType().GetField("buttons", Hidden).GetValue(Box), Button())(0).PerformClick()
                 End If
+            ElseIf Box.GetType().Name = "DialogForm" AndAlso Box.Visible Then
+                Shown.Add(Box.Text)
+                Box.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
