@@ -11,7 +11,7 @@ Partial Public Class tangoetcForm
     Private Copype2 As String
     ''' <summary>
     ''' Each flag is True while its list is enlarged, and the next empty right click restores that
-    ''' list. Retu1 belongs to List複選択３, Retu2 to the B lists and Retu3 to the C lists.
+    ''' list. Retu1 belongs to the A lists, Retu2 to the B lists and Retu3 to the C lists.
     ''' </summary>
     Private Retu1HyojiChk As Boolean
     Private Retu2HyojiChk As Boolean

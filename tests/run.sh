@@ -6,14 +6,14 @@ cd "$(dirname "$0")/.."
 need=()
 command -v mono >/dev/null || need+=(mono-complete)
 command -v xvfb-run >/dev/null || need+=(xvfb xauth)
-command -v locale-gen >/dev/null || need+=(locales)
+[ -x /usr/sbin/locale-gen ] || need+=(locales)
 if [ ${#need[@]} -gt 0 ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq --no-install-recommends "${need[@]}" >/dev/null
 fi
 if ! locale -a | grep -qx 'ja_JP.utf8'; then
   grep -qx 'ja_JP.UTF-8 UTF-8' /etc/locale.gen || echo 'ja_JP.UTF-8 UTF-8' >> /etc/locale.gen
-  locale-gen >/dev/null
+  /usr/sbin/locale-gen >/dev/null
 fi
 dotnet build tests/TangoNet.Tests -c Release -nologo -v q
 home=$(mktemp -d)
