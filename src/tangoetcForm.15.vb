@@ -12,6 +12,8 @@ Partial Public Class tangoetcForm
             Exit Sub
         End If
         Loaded = True
+        ' ListBox1 lies under Panel1 and nothing uses it; Mono raises it above the panels when the window is recreated.
+        ListBox1.Visible = False
         MyBase.OnLoad(e)
     End Sub
 
