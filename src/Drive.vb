@@ -66,8 +66,7 @@ Public Class Drive
         ' already has the file.
         If Dir(DATADRIVE & "\" & "TangList1.dat") <> "" Then
             ' Creation times are compared, not modification times. Equal times take this branch; a
-            ' later time in the current folder takes the next branch; anything else takes the
-            ' Else.
+            ' later time in the new folder takes the next branch; anything else takes the Else.
             If System.IO.File.GetCreationTime(conDATADRIVE & "\TangList1.dat") = System.IO.File.GetCreationTime(DATADRIVE & "\TangList1.dat") Then
                 ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "同じ日付の辞書ファイル(TangList1.dat)があります。" & vbCr & _
@@ -76,7 +75,7 @@ Public Class Drive
                 If ans <> Windows.Forms.DialogResult.Yes Then
                     GoTo ERR1
                 End If
-            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList1.dat") > System.IO.File.GetCreationTime(DATADRIVE & "\TangList1.dat") Then
+            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList1.dat") < System.IO.File.GetCreationTime(DATADRIVE & "\TangList1.dat") Then
                 ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "日付の新しい辞書ファイル(TangList1.dat)があります。" & vbCr & vbCr & _
                 "ファイルをコピーしますか？", "確認", MessageBoxButtons.YesNo, _
@@ -96,23 +95,23 @@ Public Class Drive
                 End If
             End If
         Else
-            ' When the new folder lacks the file, there is no choice: the copy always follows.
+            ' When the new folder lacks the file, there is no choice: the copy follows.
             ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "辞書ファイル(TangList1.dat)がありません。" & vbCr & vbCr & _
                 "コピーします。", _
 "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
-        ' The old file is deleted first because File.Copy without the overwrite flag throws when
-        ' the target exists.
+        ' Only a file of another folder is copied, so the target is kept when the current folder
+        ' lacks the file or is the new folder itself. The old file is deleted first because
+        ' File.Copy without the overwrite flag throws when the target exists.
+        If Dir(conDATADRIVE & "\" & "TangList1.dat") = "" Or StrComp(conDATADRIVE, DATADRIVE, CompareMethod.Text) = 0 Then GoTo ERR1
         If Dir(DATADRIVE & "\" & "TangList1.dat") <> "" Then
             Kill(DATADRIVE & "\" & "TangList1.dat")
         End If
-        ' If the current folder has no TangList1.dat, File.Copy throws and the later steps do not
-        ' run.
         System.IO.File.Copy(conDATADRIVE & "\" & "TangList1.dat", DATADRIVE & "\" & "TangList1.dat")
 ' This label is reached in two ways: by falling through after the copy, or by GoTo when the user
-' declines. Either way only this file is skipped and the next file is checked. The same holds for
-' ERR2 to ERR5.
+' declines or there is nothing to copy. Either way only this file is skipped and the next file is
+' checked. The same holds for ERR2 to ERR5.
 ERR1:
         If Dir(DATADRIVE & "\" & "TangList2.dat") <> "" Then
             If System.IO.File.GetCreationTime(conDATADRIVE & "\TangList2.dat") = System.IO.File.GetCreationTime(DATADRIVE & "\TangList2.dat") Then
@@ -123,7 +122,7 @@ ERR1:
                 If ans <> Windows.Forms.DialogResult.Yes Then
                     GoTo ERR2
                 End If
-            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList2.dat") > System.IO.File.GetCreationTime(DATADRIVE & "\TangList2.dat") Then
+            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList2.dat") < System.IO.File.GetCreationTime(DATADRIVE & "\TangList2.dat") Then
                 ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "日付の新しい辞書ファイル(TangList2.dat)があります。" & vbCr & vbCr & _
                 "ファイルをコピーしますか？", "確認", MessageBoxButtons.YesNo, _
@@ -146,6 +145,7 @@ ERR1:
                 "コピーします。", _
 "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        If Dir(conDATADRIVE & "\" & "TangList2.dat") = "" Or StrComp(conDATADRIVE, DATADRIVE, CompareMethod.Text) = 0 Then GoTo ERR2
         If Dir(DATADRIVE & "\" & "TangList2.dat") <> "" Then
             Kill(DATADRIVE & "\" & "TangList2.dat")
         End If
@@ -160,7 +160,7 @@ ERR2:
                 If ans <> Windows.Forms.DialogResult.Yes Then
                     GoTo ERR3
                 End If
-            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList3.dat") > System.IO.File.GetCreationTime(DATADRIVE & "\TangList3.dat") Then
+            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList3.dat") < System.IO.File.GetCreationTime(DATADRIVE & "\TangList3.dat") Then
                 ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "日付の新しい辞書ファイル(TangList3.dat)があります。" & vbCr & vbCr & _
                 "ファイルをコピーしますか？", "確認", MessageBoxButtons.YesNo, _
@@ -183,6 +183,7 @@ ERR2:
                 "コピーします。", _
 "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        If Dir(conDATADRIVE & "\" & "TangList3.dat") = "" Or StrComp(conDATADRIVE, DATADRIVE, CompareMethod.Text) = 0 Then GoTo ERR3
         If Dir(DATADRIVE & "\" & "TangList3.dat") <> "" Then
             Kill(DATADRIVE & "\" & "TangList3.dat")
         End If
@@ -197,7 +198,7 @@ ERR3:
                 If ans <> Windows.Forms.DialogResult.Yes Then
                     GoTo ERR4
                 End If
-            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList4.dat") > System.IO.File.GetCreationTime(DATADRIVE & "\TangList4.dat") Then
+            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList4.dat") < System.IO.File.GetCreationTime(DATADRIVE & "\TangList4.dat") Then
                 ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "日付の新しい辞書ファイル(TangList4.dat)があります。" & vbCr & vbCr & _
                 "ファイルをコピーしますか？", "確認", MessageBoxButtons.YesNo, _
@@ -220,6 +221,7 @@ ERR3:
                 "コピーします。", _
 "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        If Dir(conDATADRIVE & "\" & "TangList4.dat") = "" Or StrComp(conDATADRIVE, DATADRIVE, CompareMethod.Text) = 0 Then GoTo ERR4
         If Dir(DATADRIVE & "\" & "TangList4.dat") <> "" Then
             Kill(DATADRIVE & "\" & "TangList4.dat")
         End If
@@ -234,7 +236,7 @@ ERR4:
                 If ans <> Windows.Forms.DialogResult.Yes Then
                     GoTo ERR5
                 End If
-            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList5.dat") > System.IO.File.GetCreationTime(DATADRIVE & "\TangList5.dat") Then
+            ElseIf System.IO.File.GetCreationTime(conDATADRIVE & "\TangList5.dat") < System.IO.File.GetCreationTime(DATADRIVE & "\TangList5.dat") Then
                 ans = MessageBox.Show("変更されたフォルダには、" & vbCr & _
                 "日付の新しい辞書ファイル(TangList5.dat)があります。" & vbCr & vbCr & _
                 "ファイルをコピーしますか？", "確認", MessageBoxButtons.YesNo, _
@@ -257,6 +259,7 @@ ERR4:
                 "コピーします。", _
 "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
+        If Dir(conDATADRIVE & "\" & "TangList5.dat") = "" Or StrComp(conDATADRIVE, DATADRIVE, CompareMethod.Text) = 0 Then GoTo ERR5
         If Dir(DATADRIVE & "\" & "TangList5.dat") <> "" Then
             Kill(DATADRIVE & "\" & "TangList5.dat")
         End If

@@ -37,8 +37,9 @@ Partial Public Class tangoetcForm
         Select Case e.Button
             Case Windows.Forms.MouseButtons.Left
                 ' JisyoIdo(1) is the source Tag and JisyoIdo(2) the destination Tag, with 0
-                ' meaning not chosen. A left-click while a source is chosen cancels the operation
-                ' and re-enables the controls disabled on the first right-click.
+                ' meaning not chosen. A left-click while a source is chosen cancels the operation,
+                ' re-enables the controls disabled on the first right-click and sets JisyoHenChk
+                ' back to True.
                 If JisyoIdo(1) > 0 Then
                     MessageBox.Show("辞書の移動または複写操作が、回避されました。", "情報", _
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -56,6 +57,7 @@ Partial Public Class tangoetcForm
                     画面MenuItem.Enabled = True
                     最前面MenuItem.Enabled = True
                     その他MenuItem.Enabled = True
+                    JisyoHenChk = True
 
                 End If
 
@@ -121,8 +123,8 @@ Partial Public Class tangoetcForm
                     画面MenuItem.Enabled = False
                     最前面MenuItem.Enabled = False
                     その他MenuItem.Enabled = False
-                    ' Cleared while an operation is pending. Every dialog-driven end of the
-                    ' operation below sets it back to True.
+                    ' Cleared while an operation is pending. Every end of the operation, the
+                    ' left-click cancel included, sets it back to True.
                     JisyoHenChk = False
 
                 ElseIf JisyoIdo(1) > 0 And JisyoIdo(2) = 0 Then

@@ -27,7 +27,6 @@ Partial Public Class tangoetcForm
                 '左クリックの場合
             Case MouseButtons.Right
                 '右クリックの場合
-                Me.TopMost = False
 
                 ' Renaming goes on only when PassWord equals the three parts joined as strings.
                 If PassWord <> (PassS + PassY + PassM) Then
@@ -42,8 +41,9 @@ Partial Public Class tangoetcForm
                                     MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
-                ' Once both checks pass, the form is disabled while the input box is open and enabled
-                ' again at the end of this branch.
+                ' Once both checks pass, the form is disabled and not topmost while the input box is
+                ' open, and both are restored at the end of this branch.
+                Me.TopMost = False
                 Me.Enabled = False
 
                 ' The Tag of each scene item picks the case: tag n edits SeenName(n - 1) and
@@ -55,9 +55,8 @@ Partial Public Class tangoetcForm
                         ' corner.
                         Sinput = InputBox("タイトルを変更します", "変更", シーン１MenuItem.Text, Me.Left + 100, Me.Top + 100)
                         ' InputBox returns an empty string both on Cancel and on a cleared field,
-                        ' so either keeps the old name. The check runs before Trim, so input of
-                        ' only spaces passes it and is stored as an empty name.
-                        If Sinput = "" Then Exit Select
+                        ' so either keeps the old name, and so does input of only spaces.
+                        If Trim(Sinput) = "" Then Exit Select
                         シーン１MenuItem.Text = Trim(Sinput)
                         SeenName(0) = シーン１MenuItem.Text
                         ' If the list file does not exist, only the menu text and SeenName change
@@ -106,7 +105,7 @@ Partial Public Class tangoetcForm
                         End If
                     Case 2
                         Sinput = InputBox("タイトルを変更します", "変更", シーン２MenuItem.Text, Me.Left + 100, Me.Top + 100)
-                        If Sinput = "" Then Exit Select
+                        If Trim(Sinput) = "" Then Exit Select
                         シーン２MenuItem.Text = Trim(Sinput)
                         SeenName(1) = シーン２MenuItem.Text
                         If Dir(DATADRIVE & _
@@ -141,7 +140,7 @@ Partial Public Class tangoetcForm
                         End If
                     Case 3
                         Sinput = InputBox("タイトルを変更します", "変更", シーン３MenuItem.Text, Me.Left + 100, Me.Top + 100)
-                        If Sinput = "" Then Exit Select
+                        If Trim(Sinput) = "" Then Exit Select
                         シーン３MenuItem.Text = Trim(Sinput)
                         SeenName(2) = シーン３MenuItem.Text
                         If Dir(DATADRIVE & _
@@ -176,7 +175,7 @@ Partial Public Class tangoetcForm
                         End If
                     Case 4
                         Sinput = InputBox("タイトルを変更します", "変更", シーン４MenuItem.Text, Me.Left + 100, Me.Top + 100)
-                        If Sinput = "" Then Exit Select
+                        If Trim(Sinput) = "" Then Exit Select
                         シーン４MenuItem.Text = Trim(Sinput)
                         SeenName(3) = シーン４MenuItem.Text
                         If Dir(DATADRIVE & _
@@ -211,7 +210,7 @@ Partial Public Class tangoetcForm
                         End If
                     Case 5
                         Sinput = InputBox("タイトルを変更します", "変更", シーン５MenuItem.Text, Me.Left + 100, Me.Top + 100)
-                        If Sinput = "" Then Exit Select
+                        If Trim(Sinput) = "" Then Exit Select
                         シーン５MenuItem.Text = Trim(Sinput)
                         SeenName(4) = シーン５MenuItem.Text
                         If Dir(DATADRIVE & _
@@ -269,8 +268,8 @@ Partial Public Class tangoetcForm
                 End If
                 シーン１複写MenuItem.Text = シーン１MenuItem.Text : シーン２複写MenuItem.Text = シーン２MenuItem.Text : シーン３複写MenuItem.Text = シーン３MenuItem.Text
                 シーン４複写MenuItem.Text = シーン４MenuItem.Text : シーン５複写MenuItem.Text = シーン５MenuItem.Text
-                ' "★" in the always-on-top item marks that mode. TopMost was cleared at the start
-                ' and is restored only in that case.
+                ' "★" in the always-on-top item marks that mode. TopMost was cleared after the
+                ' checks and is restored only in that case.
                 If Me.最前面MenuItem.Text = "★" Then
                     Me.TopMost = True
                 End If

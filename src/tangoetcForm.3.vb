@@ -524,7 +524,7 @@ Partial Public Class tangoetcForm
             If TangMemo(SentakuNo1, GyoNo) = "★★★★★★★★★★★★★★★★★★★★" Then
                 Exit For
             Else
-                If GyoNo = 100 Then
+                If GyoNo = 200 Then
                     Nyuryoku.TextBox2.Text += TangMemo(SentakuNo1, GyoNo)
                 Else
                     If TangMemo(SentakuNo1, GyoNo + 1) = "★★★★★★★★★★★★★★★★★★★★" Then
@@ -579,7 +579,7 @@ Partial Public Class tangoetcForm
             If TangMemo(SentakuNo1, GyoNo) = "★★★★★★★★★★★★★★★★★★★★" Then
                 Exit For
             Else
-                If GyoNo = 100 Then
+                If GyoNo = 200 Then
                     Nyuryoku.TextBox2.Text += TangMemo(SentakuNo1, GyoNo)
                 Else
                     If TangMemo(SentakuNo1, GyoNo + 1) = "★★★★★★★★★★★★★★★★★★★★" Then
@@ -632,7 +632,7 @@ Partial Public Class tangoetcForm
             If TangMemo(SentakuNo1, GyoNo) = "★★★★★★★★★★★★★★★★★★★★" Then
                 Exit For
             Else
-                If GyoNo = 100 Then
+                If GyoNo = 200 Then
                     Nyuryoku.TextBox2.Text += TangMemo(SentakuNo1, GyoNo)
                 Else
                     If TangMemo(SentakuNo1, GyoNo + 1) = "★★★★★★★★★★★★★★★★★★★★" Then

@@ -331,9 +331,11 @@ Partial Public Class tangoetcForm
         ' Set only here, just before the form closes.
         KanDelChk = True
 
-        ' Kill raises an error when the file is absent, so this line requires the preferences file
-        ' to exist in KihonFolder.
-        Kill(KihonFolder & "\" & "ＴＡＮＧ環境設定.dat")
+        ' The file exists only once the settings were written at a close; without it there is
+        ' nothing to delete.
+        If Dir(KihonFolder & "\" & "ＴＡＮＧ環境設定.dat") <> "" Then
+            Kill(KihonFolder & "\" & "ＴＡＮＧ環境設定.dat")
+        End If
 
         Ans = MessageBox.Show("一端終了します。" & vbCr & vbCr & "単語etcNetを、再度起動して下さい。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 

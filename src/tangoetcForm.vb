@@ -31,6 +31,7 @@ Partial Public Class tangoetcForm
 			JuhukuChk = True
 			MessageBox.Show("単語etcNetを" & vbCr & "複数起動することは出来ません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 			Me.Close()
+			Exit Sub
 		End If
 
 		TanVersion = "1.06a"
@@ -98,6 +99,7 @@ Partial Public Class tangoetcForm
 			Else
 				MessageBox.Show("元の辞書ファイル（DfTangList1.dat）が、見当たりません。" & vbCr & vbCr & "終了します。", "辞書読込エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Me.Close()
+				Exit Sub
 			End If
 			If Dir(Application.StartupPath & "\DfTangList2.dat") <> "" Then
 				If Dir(DATADRIVE & "\TangList2.dat") = "" Then
@@ -106,6 +108,7 @@ Partial Public Class tangoetcForm
 			Else
 				MessageBox.Show("元の辞書ファイル（DfTangList2.dat）が、見当たりません。" & vbCr & vbCr & "終了します。", "辞書読込エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Me.Close()
+				Exit Sub
 			End If
 			If Dir(Application.StartupPath & "\DfTangList3.dat") <> "" Then
 				If Dir(DATADRIVE & "\TangList3.dat") = "" Then
@@ -114,6 +117,7 @@ Partial Public Class tangoetcForm
 			Else
 				MessageBox.Show("元の辞書ファイル（DfTangList3.dat）が、見当たりません。" & vbCr & vbCr & "終了します。", "辞書読込エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Me.Close()
+				Exit Sub
 			End If
 			If Dir(Application.StartupPath & "\DfTangList4.dat") <> "" Then
 				If Dir(DATADRIVE & "\TangList4.dat") = "" Then
@@ -122,6 +126,7 @@ Partial Public Class tangoetcForm
 			Else
 				MessageBox.Show("元の辞書ファイル（DfTangList4.dat）が、見当たりません。" & vbCr & vbCr & "終了します。", "辞書読込エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Me.Close()
+				Exit Sub
 			End If
 			If Dir(Application.StartupPath & "\DfTangList5.dat") <> "" Then
 				If Dir(DATADRIVE & "\TangList5.dat") = "" Then
@@ -130,6 +135,7 @@ Partial Public Class tangoetcForm
 			Else
 				MessageBox.Show("元の辞書ファイル（DfTangList5.dat）が、見当たりません。" & vbCr & vbCr & "終了します。", "辞書読込エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Me.Close()
+				Exit Sub
 			End If
 		End If
 

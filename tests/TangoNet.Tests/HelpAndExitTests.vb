@@ -48,6 +48,7 @@ Public Class HelpAndExitTests
                 Assert.Contains("注意:単語etcNetを" & vbCr & "複数起動することは出来ません。", Gui.Shown)
                 Gui.Run(Sub() Assert.False(Main.Visible))
                 Assert.False(File.Exists(Gui.Folder & "/ＴＡＮＧ環境設定.dat"))
+                Assert.False(File.Exists(Gui.Folder & "/TangoNet.$$$"))
             Finally
                 Other.Kill()
             End Try
@@ -69,6 +70,31 @@ Public Class HelpAndExitTests
                 End Sub)
         Assert.All({1, 2, 3, 4, 5}, Sub(n) Assert.Equal(File.ReadAllBytes(Gui.Folder & "/TangList" & n & ".dat"), File.ReadAllBytes(Chosen & "/TangList" & n & ".dat")))
         Assert.False(File.Exists(Gui.Folder & "/TangoNet.$$$"))
+    End Sub
+
+    <Fact>
+    Public Sub DriveNamesTheNewerAndOlderFilesAndDeletesNoneWithoutASource()
+        Dim Chosen = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim Files = Function(Folder As String) {1, 2, 3, 4, 5}.Select(Function(n) File.ReadAllBytes(Folder & "/TangList" & n & ".dat")).ToList()
+        For Each n In {1, 2, 3, 4, 5}
+            File.SetLastWriteTime(Gui.Folder & "/TangList" & n & ".dat", New DateTime(2010, 1, 1))
+            File.WriteAllText(Chosen & "/TangList" & n & ".dat", "先")
+            File.SetLastWriteTime(Chosen & "/TangList" & n & ".dat", New DateTime(If(n Mod 2 = 1, 2020, 2005), 1, 1))
+        Next
+        File.Delete(Gui.Folder & "/TangList3.dat")
+        Dim Choose = Sub(Folder As String)
+                         Gui.Run(Sub()
+                                     MyProject.Forms.Drive.Show()
+                                     MyProject.Forms.Drive.DirListBox1.Path = Folder
+                                     MyProject.Forms.Drive.Button1.PerformClick()
+                                 End Sub)
+                     End Sub
+        Choose(Chosen)
+        Assert.All({1, 2, 3, 4, 5}, Sub(n) Assert.Contains("確認:変更されたフォルダには、" & vbCr & "日付の" & If(n Mod 2 = 1, "新しい", "古い") & "辞書ファイル(TangList" & n & ".dat)があります。" & vbCr & vbCr & "ファイルをコピーしますか？", Gui.Shown))
+        Assert.Equal("先", File.ReadAllText(Chosen & "/TangList3.dat"))
+        Dim Before = Files(Chosen)
+        Choose(TangoNet.DATADRIVE)
+        Assert.Equal(Before, Files(Chosen))
     End Sub
 
 End Class

@@ -41,6 +41,10 @@ Public Class MenuTests
 
     <Fact>
     Public Sub DeletingTheSettingsClosesWithoutWritingThemAgain()
+        Gui.Run(Sub() Main.環境設定削除MenuItem.PerformClick())
+        Assert.Contains("情報:一端終了します。" & vbCr & vbCr & "単語etcNetを、再度起動して下さい。", Gui.Shown)
+        Assert.False(File.Exists(Gui.Folder & "/ＴＡＮＧ環境設定.dat"))
+        Gui.Start()
         Gui.Quit()
         Gui.Start()
         Assert.True(File.Exists(Gui.Folder & "/ＴＡＮＧ環境設定.dat"))
