@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class tangoetcForm
     Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
@@ -1302,4 +1318,133 @@ Partial Class tangoetcForm
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents List複選択１ As System.Windows.Forms.ListBox
+    Friend WithEvents Button辞書編集 As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents List複選択１B As System.Windows.Forms.ListBox
+    Friend WithEvents Button辞書編集B As System.Windows.Forms.Button
+    Friend WithEvents 設定MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書フォルダ設定MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書バックアップMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書Ｂ保存MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書Ｂ読込MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 画面MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents その他MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ヘルプMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents バージョン情報MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 終了MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 環境設定削除MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Button選択 As System.Windows.Forms.Button
+    Friend WithEvents Button選択B As System.Windows.Forms.Button
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Button選択C As System.Windows.Forms.Button
+    Friend WithEvents List複選択１C As System.Windows.Forms.ListBox
+    Friend WithEvents Button辞書編集C As System.Windows.Forms.Button
+    Friend WithEvents グループＡMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents グループＢMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents グループＣMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents グループＡＢMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents グループＡＣMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents グループＢＣMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents グループＡＢＣMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 管理権MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 異常回避MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button20 As System.Windows.Forms.Button
+    Friend WithEvents Button19 As System.Windows.Forms.Button
+    Friend WithEvents Button18 As System.Windows.Forms.Button
+    Friend WithEvents Button17 As System.Windows.Forms.Button
+    Friend WithEvents Button16 As System.Windows.Forms.Button
+    Friend WithEvents Button15 As System.Windows.Forms.Button
+    Friend WithEvents Button14 As System.Windows.Forms.Button
+    Friend WithEvents Button13 As System.Windows.Forms.Button
+    Friend WithEvents Button12 As System.Windows.Forms.Button
+    Friend WithEvents Button11 As System.Windows.Forms.Button
+    Friend WithEvents Button30 As System.Windows.Forms.Button
+    Friend WithEvents Button29 As System.Windows.Forms.Button
+    Friend WithEvents Button28 As System.Windows.Forms.Button
+    Friend WithEvents Button27 As System.Windows.Forms.Button
+    Friend WithEvents Button26 As System.Windows.Forms.Button
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents Button24 As System.Windows.Forms.Button
+    Friend WithEvents Button23 As System.Windows.Forms.Button
+    Friend WithEvents Button22 As System.Windows.Forms.Button
+    Friend WithEvents Button21 As System.Windows.Forms.Button
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 辞書１段MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書２段MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 辞書３段MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents List複選択３ As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択２ As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択３B As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択２B As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択３C As System.Windows.Forms.ListBox
+    Friend WithEvents List複選択２C As System.Windows.Forms.ListBox
+    Friend WithEvents 最前面MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button選択3 As System.Windows.Forms.Button
+    Friend WithEvents Button選択2 As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集3 As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集2 As System.Windows.Forms.Button
+    Friend WithEvents Button選択3B As System.Windows.Forms.Button
+    Friend WithEvents Button選択2B As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集3B As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集2B As System.Windows.Forms.Button
+    Friend WithEvents Button選択3C As System.Windows.Forms.Button
+    Friend WithEvents Button選択2C As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集3C As System.Windows.Forms.Button
+    Friend WithEvents Button辞書編集2C As System.Windows.Forms.Button
+    Friend WithEvents シーン１MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン２MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン３MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents アプリMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents アプリ名一覧MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 選択方法MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 上下キーMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 貼付方法MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 貼付有無MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン４MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン５MenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents 設定一覧MenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents メール要領MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+
+
+    Friend WithEvents フォルダ確認ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォルダ確認１ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents フォルダ確認２ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents フォルダ確認３ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン毎MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン毎１MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン毎２MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 免責ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents シーン大きさ複写MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン１複写MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン２複写MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン３複写MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン４複写MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents シーン５複写MenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
 End Class
