@@ -1,7 +1,6 @@
 Imports System.Text.RegularExpressions
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     Private Sub List複選択_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles List複選択１.MouseEnter, List複選択１B.MouseEnter, List複選択１C.MouseEnter, List複選択２.MouseEnter, List複選択２B.MouseEnter
         sender.Select()

@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' A button whose dictionary is on show, coloured by ボタン選択, enlarges or restores its list;

@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits Form
 
     ''' <summary>
     ''' Maps the pressed word-list button to one list in one column, then toggles that list between

@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     Private Loaded As Boolean
 

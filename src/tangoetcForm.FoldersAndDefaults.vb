@@ -2,7 +2,6 @@ Option Explicit On
 Imports System.Windows.Forms.DialogResult
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Shared by the three folder menu items; sender.Tag picks the folder: 1 is the startup folder,

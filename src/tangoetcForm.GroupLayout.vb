@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Shows the group panels selected by ABCNo, checks the one matching menu item and sizes the

@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Text handed to the clipboard: the chosen entries joined by vbCrLf.

@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Loads the data file for the current SeenNo into TangMemo, one row per group (0 to 29) with

@@ -1,7 +1,6 @@
 Imports Microsoft.VisualBasic.Compatibility
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     '環境設定読込
     Private Sub 環境設定読込()

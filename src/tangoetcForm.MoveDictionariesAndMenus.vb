@@ -4,7 +4,6 @@ Imports VB = Microsoft.VisualBasic
 Imports System
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     '移動または複写操作
     Dim JisyoIdo(2) As Integer

@@ -4,7 +4,6 @@ Imports System.Security.AccessControl
 Imports TangoNet.My
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' A right click on any of the five scene items renames that scene, writes the new name into

@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Restores the saved scene SeenNo (1 to 5) from KankyoSettei. This sets the tier lists, the

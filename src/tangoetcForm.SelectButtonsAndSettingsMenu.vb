@@ -5,7 +5,6 @@ Imports System.IO
 Imports System.Runtime.InteropServices
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
 
     ''' <summary>

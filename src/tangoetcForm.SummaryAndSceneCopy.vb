@@ -1,5 +1,4 @@
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Copies the current menu states into the Joutai summary dialog. Each menu item's text holds a

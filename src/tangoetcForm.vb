@@ -1,7 +1,6 @@
 Imports Microsoft.VisualBasic.Compatibility
 
 Partial Public Class tangoetcForm
-    Inherits System.Windows.Forms.Form
 
 	Dim KanDelChk As Boolean
 	Dim JuhukuChk As Boolean
