@@ -11,10 +11,6 @@ Partial Public Class tangoetcForm
     ''' </summary>
     Private Sub フォルダ確認ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles フォルダ確認１ToolStripMenuItem.Click, フォルダ確認２ToolStripMenuItem.Click, フォルダ確認３ToolStripMenuItem.Click
 
-        Dim btn As MsgBoxResult
-        Dim foldername As String
-        Dim filename As String
-        Dim ftitle As String
         Dim Res As DialogResult
 
         If sender.tag = 1 Then

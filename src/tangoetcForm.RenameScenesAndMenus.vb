@@ -15,11 +15,11 @@ Partial Public Class tangoetcForm
        シーン４MenuItem.MouseUp, シーン５MenuItem.MouseUp
         ' buf holds indices 0 to 6100, so a list file read below must stay within 6101 lines. The
         ' read loop has no bound of its own.
-        Dim i, j, k, m As Integer, buf(6100) As String
-        Dim templatesFile As String
-        Dim strInput, Sinput As String
+        Dim i, j As Integer, buf(6100) As String
+        Dim templatesFolder As String
+        Dim Sinput As String
 
-        i = 0 : j = 0 : k = 0 : m = 0
+        i = 0 : j = 0
         '右クリックの場合
         Select Case e.Button
             Case MouseButtons.Left
@@ -82,17 +82,17 @@ Partial Public Class tangoetcForm
                             ' written there, copied over the data path, and then the staged copy
                             ' is deleted. If that folder does not exist, the file is written
                             ' straight to the data path.
-                            templatesFile = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
-                            If IO.Directory.Exists(templatesFile) Then
-                                FileOpen(1, templatesFile & "\" & "TangList1.dat", _
+                            templatesFolder = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
+                            If IO.Directory.Exists(templatesFolder) Then
+                                FileOpen(1, templatesFolder & "\" & "TangList1.dat", _
                                 OpenMode.Output)
                                 For i = 0 To j - 1
                                     PrintLine(1, buf(i))
                                 Next
                                 FileClose(1)
-                                FileCopy(templatesFile & "\" & "TangList1.dat", DATADRIVE & _
+                                FileCopy(templatesFolder & "\" & "TangList1.dat", DATADRIVE & _
                                         "\" & "TangList1.dat")
-                                Kill(templatesFile & "\" & "TangList1.dat")
+                                Kill(templatesFolder & "\" & "TangList1.dat")
                             Else
                                 FileOpen(1, DATADRIVE & "\" & "TangList1.dat", _
                                 OpenMode.Output)
@@ -117,17 +117,17 @@ Partial Public Class tangoetcForm
                             FileClose(1)
                             buf(1) = "辞書名=" & SeenName(1)
                             Kill(DATADRIVE & "\" & "TangList2.dat")
-                            templatesFile = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
-                            If IO.Directory.Exists(templatesFile) Then
-                                FileOpen(1, templatesFile & "\" & "TangList2.dat", _
+                            templatesFolder = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
+                            If IO.Directory.Exists(templatesFolder) Then
+                                FileOpen(1, templatesFolder & "\" & "TangList2.dat", _
                                 OpenMode.Output)
                                 For i = 0 To j - 1
                                     PrintLine(1, buf(i))
                                 Next
                                 FileClose(1)
-                                FileCopy(templatesFile & "\" & "TangList2.dat", DATADRIVE & _
+                                FileCopy(templatesFolder & "\" & "TangList2.dat", DATADRIVE & _
                                         "\" & "TangList2.dat")
-                                Kill(templatesFile & "\" & "TangList2.dat")
+                                Kill(templatesFolder & "\" & "TangList2.dat")
                             Else
                                 FileOpen(1, DATADRIVE & "\" & "TangList2.dat", _
                                 OpenMode.Output)
@@ -152,17 +152,17 @@ Partial Public Class tangoetcForm
                             FileClose(1)
                             buf(1) = "辞書名=" & SeenName(2)
                             Kill(DATADRIVE & "\" & "TangList3.dat")
-                            templatesFile = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
-                            If IO.Directory.Exists(templatesFile) Then
-                                FileOpen(1, templatesFile & "\" & "TangList3.dat", _
+                            templatesFolder = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
+                            If IO.Directory.Exists(templatesFolder) Then
+                                FileOpen(1, templatesFolder & "\" & "TangList3.dat", _
                                 OpenMode.Output)
                                 For i = 0 To j - 1
                                     PrintLine(1, buf(i))
                                 Next
                                 FileClose(1)
-                                FileCopy(templatesFile & "\" & "TangList3.dat", DATADRIVE & _
+                                FileCopy(templatesFolder & "\" & "TangList3.dat", DATADRIVE & _
                                         "\" & "TangList3.dat")
-                                Kill(templatesFile & "\" & "TangList3.dat")
+                                Kill(templatesFolder & "\" & "TangList3.dat")
                             Else
                                 FileOpen(1, DATADRIVE & "\" & "TangList3.dat", _
                                 OpenMode.Output)
@@ -187,17 +187,17 @@ Partial Public Class tangoetcForm
                             FileClose(1)
                             buf(1) = "辞書名=" & SeenName(3)
                             Kill(DATADRIVE & "\" & "TangList4.dat")
-                            templatesFile = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
-                            If IO.Directory.Exists(templatesFile) Then
-                                FileOpen(1, templatesFile & "\" & "TangList4.dat", _
+                            templatesFolder = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
+                            If IO.Directory.Exists(templatesFolder) Then
+                                FileOpen(1, templatesFolder & "\" & "TangList4.dat", _
                                 OpenMode.Output)
                                 For i = 0 To j - 1
                                     PrintLine(1, buf(i))
                                 Next
                                 FileClose(1)
-                                FileCopy(templatesFile & "\" & "TangList4.dat", DATADRIVE & _
+                                FileCopy(templatesFolder & "\" & "TangList4.dat", DATADRIVE & _
                                         "\" & "TangList4.dat")
-                                Kill(templatesFile & "\" & "TangList4.dat")
+                                Kill(templatesFolder & "\" & "TangList4.dat")
                             Else
                                 FileOpen(1, DATADRIVE & "\" & "TangList4.dat", _
                                 OpenMode.Output)
@@ -222,17 +222,17 @@ Partial Public Class tangoetcForm
                             FileClose(1)
                             buf(1) = "辞書名=" & SeenName(4)
                             Kill(DATADRIVE & "\" & "TangList5.dat")
-                            templatesFile = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
-                            If IO.Directory.Exists(templatesFile) Then
-                                FileOpen(1, templatesFile & "\" & "TangList5.dat", _
+                            templatesFolder = Environment.GetFolderPath(Environment.SpecialFolder.Templates)
+                            If IO.Directory.Exists(templatesFolder) Then
+                                FileOpen(1, templatesFolder & "\" & "TangList5.dat", _
                                 OpenMode.Output)
                                 For i = 0 To j - 1
                                     PrintLine(1, buf(i))
                                 Next
                                 FileClose(1)
-                                FileCopy(templatesFile & "\" & "TangList5.dat", DATADRIVE & _
+                                FileCopy(templatesFolder & "\" & "TangList5.dat", DATADRIVE & _
                                         "\" & "TangList5.dat")
-                                Kill(templatesFile & "\" & "TangList5.dat")
+                                Kill(templatesFolder & "\" & "TangList5.dat")
                             Else
                                 FileOpen(1, DATADRIVE & "\" & "TangList5.dat", _
                                 OpenMode.Output)

@@ -139,7 +139,7 @@ Partial Public Class tangoetcForm
         ' Each of the five files is handled on its own. A missing TangList file only produces a
         ' warning, and the remaining files are still backed up.
         If Dir(DATADRIVE & "\TangList1.dat") = "" Then
-            Ans = MessageBox.Show("TangList1.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("TangList1.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
             ' File.Copy without overwrite throws if the target exists, so any old backup is
             ' deleted first.
@@ -155,7 +155,7 @@ Partial Public Class tangoetcForm
             End If
         End If
         If Dir(DATADRIVE & "\TangList2.dat") = "" Then
-            Ans = MessageBox.Show("TangList2.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("TangList2.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
             If Dir(DATADRIVE & "\BackTangList2.dat") <> "" Then Kill(DATADRIVE & "\BackTangList2.dat")
             File.Copy(DATADRIVE & "\TangList2.dat", DATADRIVE & "\BackTangList2.dat")
@@ -165,7 +165,7 @@ Partial Public Class tangoetcForm
             End If
         End If
         If Dir(DATADRIVE & "\TangList3.dat") = "" Then
-            Ans = MessageBox.Show("TangList3.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("TangList3.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
             If Dir(DATADRIVE & "\BackTangList3.dat") <> "" Then Kill(DATADRIVE & "\BackTangList3.dat")
             File.Copy(DATADRIVE & "\TangList3.dat", DATADRIVE & "\BackTangList3.dat")
@@ -175,7 +175,7 @@ Partial Public Class tangoetcForm
             End If
         End If
         If Dir(DATADRIVE & "\TangList4.dat") = "" Then
-            Ans = MessageBox.Show("TangList4.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("TangList4.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
             If Dir(DATADRIVE & "\BackTangList4.dat") <> "" Then Kill(DATADRIVE & "\BackTangList4.dat")
             File.Copy(DATADRIVE & "\TangList4.dat", DATADRIVE & "\BackTangList4.dat")
@@ -185,7 +185,7 @@ Partial Public Class tangoetcForm
             End If
         End If
         If Dir(DATADRIVE & "\TangList5.dat") = "" Then
-            Ans = MessageBox.Show("TangList5.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("TangList5.dat ファイルがありません。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
             If Dir(DATADRIVE & "\BackTangList5.dat") <> "" Then Kill(DATADRIVE & "\BackTangList5.dat")
             File.Copy(DATADRIVE & "\TangList5.dat", DATADRIVE & "\BackTangList5.dat")
@@ -194,15 +194,13 @@ Partial Public Class tangoetcForm
                 File.Copy(DATADRIVE & "\TangList5.dat", KihonFolder & "\BackTangList5.dat")
             End If
         End If
-        Ans = MessageBox.Show("バックアップが終了しました。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show("バックアップが終了しました。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
 
     Private Sub 辞書Ｂ読込MenuItem_Click_1(sender As Object, e As EventArgs) Handles 辞書Ｂ読込MenuItem.Click
 
         Dim Ans As Integer
-        Dim Kotoba As Integer = 0
-        Dim Imi As Integer = 0
 
         If Not PassWord = PassS & PassY & PassM Then
             Dim Ans3 As Integer
@@ -222,7 +220,7 @@ Partial Public Class tangoetcForm
         If Dir(DATADRIVE & "\BackTangList1.dat") = "" Then
             If Not DATADRIVE = KihonFolder Then
                 If Dir(KihonFolder & "\BackTangList1.dat") = "" Then
-                    Ans = MessageBox.Show("BackTangList1.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("BackTangList1.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     ' The current dictionary file is deleted first because File.Copy will not
                     ' overwrite it.
@@ -230,7 +228,7 @@ Partial Public Class tangoetcForm
                     File.Copy(KihonFolder & "\BackTangList1.dat", DATADRIVE & "\TangList1.dat")
                 End If
             Else
-                Ans = MessageBox.Show("BackTangList1.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("BackTangList1.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
             If Dir(DATADRIVE & "\TangList1.dat") <> "" Then Kill(DATADRIVE & "\TangList1.dat")
@@ -239,13 +237,13 @@ Partial Public Class tangoetcForm
         If Dir(DATADRIVE & "\BackTangList2.dat") = "" Then
             If Not DATADRIVE = KihonFolder Then
                 If Dir(KihonFolder & "\BackTangList2.dat") = "" Then
-                    Ans = MessageBox.Show("BackTangList2.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("BackTangList2.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     If Dir(DATADRIVE & "\TangList2.dat") <> "" Then Kill(DATADRIVE & "\TangList2.dat")
                     File.Copy(KihonFolder & "\BackTangList2.dat", DATADRIVE & "\TangList2.dat")
                 End If
             Else
-                Ans = MessageBox.Show("BackTangList2.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("BackTangList2.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
             If Dir(DATADRIVE & "\TangList2.dat") <> "" Then Kill(DATADRIVE & "\TangList2.dat")
@@ -254,14 +252,14 @@ Partial Public Class tangoetcForm
         If Dir(DATADRIVE & "\BackTangList3.dat") = "" Then
             If Not DATADRIVE = KihonFolder Then
                 If Dir(KihonFolder & "\BackTangList3.dat") = "" Then
-                    Ans = MessageBox.Show("BackTangList3.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("BackTangList3.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     If Dir(DATADRIVE & "\TangList3.dat") <> "" Then Kill(DATADRIVE & "\TangList3.dat")
 
                     File.Copy(KihonFolder & "\BackTangList3.dat", DATADRIVE & "\TangList3.dat")
                 End If
             Else
-                Ans = MessageBox.Show("BackTangList3.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("BackTangList3.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
 
@@ -272,13 +270,13 @@ Partial Public Class tangoetcForm
         If Dir(DATADRIVE & "\BackTangList4.dat") = "" Then
             If Not DATADRIVE = KihonFolder Then
                 If Dir(KihonFolder & "\BackTangList4.dat") = "" Then
-                    Ans = MessageBox.Show("BackTangList4.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("BackTangList4.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     If Dir(DATADRIVE & "\TangList4.dat") <> "" Then Kill(DATADRIVE & "\TangList4.dat")
                     File.Copy(KihonFolder & "\BackTangList4.dat", DATADRIVE & "\TangList4.dat")
                 End If
             Else
-                Ans = MessageBox.Show("BackTangList4.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("BackTangList4.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
             If Dir(DATADRIVE & "\TangList4.dat") <> "" Then Kill(DATADRIVE & "\TangList4.dat")
@@ -288,13 +286,13 @@ Partial Public Class tangoetcForm
         If Dir(DATADRIVE & "\BackTangList5.dat") = "" Then
             If Not DATADRIVE = KihonFolder Then
                 If Dir(KihonFolder & "\BackTangList5.dat") = "" Then
-                    Ans = MessageBox.Show("BackTangList5.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("BackTangList5.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     If Dir(DATADRIVE & "\TangList5.dat") <> "" Then Kill(DATADRIVE & "\TangList5.dat")
                     File.Copy(KihonFolder & "\BackTangList5.dat", DATADRIVE & "\TangList5.dat")
                 End If
             Else
-                Ans = MessageBox.Show("BackTangList5.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("BackTangList5.dat" & vbCr & "バックアップファイルはありません。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Else
             If Dir(DATADRIVE & "\TangList5.dat") <> "" Then Kill(DATADRIVE & "\TangList5.dat")
@@ -305,7 +303,7 @@ Partial Public Class tangoetcForm
         ' The dictionary is reloaded and the lists are rewritten even if none of the five files
         ' was restored.
         LIST書込()
-        Ans = MessageBox.Show("読込が終了しました。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show("読込が終了しました。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
     End Sub
 
@@ -336,7 +334,7 @@ Partial Public Class tangoetcForm
             Kill(KihonFolder & "\" & "ＴＡＮＧ環境設定.dat")
         End If
 
-        Ans = MessageBox.Show("一端終了します。" & vbCr & vbCr & "単語etcNetを、再度起動して下さい。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        MessageBox.Show("一端終了します。" & vbCr & vbCr & "単語etcNetを、再度起動して下さい。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
         Me.Close()
 
@@ -385,7 +383,7 @@ Partial Public Class tangoetcForm
         Me.画面MenuItem.Enabled = False
         Me.その他MenuItem.Enabled = False
 
-        Ans = MessageBox.Show("安全のため、単語etcを一端終了して、" & vbCr & "再度単語etcを起動して下さい。", "注意", _
+        MessageBox.Show("安全のため、単語etcを一端終了して、" & vbCr & "再度単語etcを起動して下さい。", "注意", _
                MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
     End Sub
