@@ -472,7 +472,7 @@ Partial Public Class tangoetcForm
             ' the switch. Reloading the lists and buttons depends on the new SeenNo.
             SeenNo = DfSeenNo
 
-            シーン保持2()
+            シーン復元()
 
             辞書読込()
             LIST書込()

@@ -406,7 +406,7 @@ Partial Public Class tangoetcForm
 
         ' The Tag is stored as is, not shifted like ABCNo.
         JisyoDan = sender.tag
-        フォーム変更2()
+        辞書段数変更()
 
     End Sub
 #End Region
@@ -618,11 +618,11 @@ Partial Public Class tangoetcForm
         End If
 
         シーン保持()
-        ' シーン保持 runs while SeenNo still holds the old scene and シーン保持2 runs with the new one, so
+        ' シーン保持 runs while SeenNo still holds the old scene and シーン復元 runs with the new one, so
         ' the two calls must stay on either side of this assignment.
         SeenNo = sender.tag
-        シーン保持2()
-        フォーム変更2()
+        シーン復元()
+        辞書段数変更()
 
         辞書読込()
         LIST書込()

@@ -6,7 +6,7 @@ Partial Public Class tangoetcForm
     ''' forces a resize. Each scene owns a block of twenty slots starting at 20 * SeenNo, and the
     ''' offsets within the block are the same for every scene.
     ''' </summary>
-    Private Sub シーン保持2()
+    Private Sub シーン復元()
 
         ' A SeenNo outside 1 to 5 restores nothing from any slot.
         Select Case SeenNo

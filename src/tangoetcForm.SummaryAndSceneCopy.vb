@@ -194,26 +194,26 @@ Partial Public Class tangoetcForm
     ''' </summary>
     Private Sub シーン複写MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles シーン１複写MenuItem.Click, シーン２複写MenuItem.Click, シーン３複写MenuItem.Click, シーン４複写MenuItem.Click, シーン５複写MenuItem.Click
 
-        Dim fuk1 As String = ""
+        Dim FukushaMoto As String = ""
         If sender.tag = 1 Then
-            fuk1 = シーン１MenuItem.Text
+            FukushaMoto = シーン１MenuItem.Text
         End If
         If sender.tag = 2 Then
-            fuk1 = シーン２MenuItem.Text
+            FukushaMoto = シーン２MenuItem.Text
         End If
         If sender.tag = 3 Then
-            fuk1 = シーン３MenuItem.Text
+            FukushaMoto = シーン３MenuItem.Text
         End If
         If sender.tag = 4 Then
-            fuk1 = シーン４MenuItem.Text
+            FukushaMoto = シーン４MenuItem.Text
         End If
         If sender.tag = 5 Then
-            fuk1 = シーン５MenuItem.Text
+            FukushaMoto = シーン５MenuItem.Text
         End If
 
         ' With a Tag outside 1–5 the name shown is empty, and choosing Yes changes nothing.
         If MessageBox.Show("表示される枠の巾・高さを" & vbCr & _
-         "「" & fuk1 & "」の枠から複写します。" & vbCr & vbCr & _
+         "「" & FukushaMoto & "」の枠から複写します。" & vbCr & vbCr & _
          "よろしいですか？", "確認", _
          MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
          MessageBoxDefaultButton.Button1) = DialogResult.No Then

@@ -15,7 +15,7 @@ Partial Public Class tangoetcForm
 		Dim WORKint As Integer
 		Dim Kaisu As Integer
         Dim KidoDT As DateTime
-        Dim QfilePath() As String
+        Dim WorkFileLines() As String
 
 		ProName = Process.GetCurrentProcess.ProcessName
 		Procs = Process.GetProcessesByName(ProName)
@@ -205,20 +205,20 @@ Partial Public Class tangoetcForm
 			FileClose(1)
 			SetAttr(DATADRIVE & "\TangoNet.$$$", FileAttribute.Hidden)
 		Else
-			ReDim QfilePath(2)
+			ReDim WorkFileLines(2)
 			' The file is made Normal only while it is read, then hidden again.
 			SetAttr(DATADRIVE & "\TangoNet.$$$", FileAttribute.Normal)
 			FileOpen(1, DATADRIVE & "\TangoNet.$$$", OpenMode.Input)
-			QfilePath(0) = LineInput(1)
-			QfilePath(1) = LineInput(1)
+			WorkFileLines(0) = LineInput(1)
+			WorkFileLines(1) = LineInput(1)
 			FileClose(1)
 			SetAttr(DATADRIVE & "\TangoNet.$$$", FileAttribute.Hidden)
-			KanriPCname = QfilePath(0)
+			KanriPCname = WorkFileLines(0)
 			' A matching host name means this PC manages the folder. A different host name leaves
 			' HAYAIMONOGATI False, and KanriPCname shows which PC holds the folder.
-			If Hostname = QfilePath(0) And KidoTime = QfilePath(1) Then
+			If Hostname = WorkFileLines(0) And KidoTime = WorkFileLines(1) Then
 				HAYAIMONOGATI = True
-			ElseIf Hostname = QfilePath(0) Then
+			ElseIf Hostname = WorkFileLines(0) Then
 				HAYAIMONOGATI = True
 				' Output mode cannot open an existing hidden file, so the old marker is made
 				' Normal and deleted before the new start time is written.

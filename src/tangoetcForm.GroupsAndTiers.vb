@@ -162,7 +162,7 @@ Partial Public Class tangoetcForm
     ''' controls are active for JisyoDan 2 and 3, and tier 3 controls only for 3. First-tier
     ''' controls are not touched here.
     ''' </summary>
-    Private Sub フォーム変更2()
+    Private Sub 辞書段数変更()
         辞書１段MenuItem.Checked = False
         辞書２段MenuItem.Checked = False
         辞書３段MenuItem.Checked = False
