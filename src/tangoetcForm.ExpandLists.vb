@@ -18,575 +18,575 @@ Partial Public Class tangoetcForm
             ' same ARGB is not equal. The unsuffixed column is tested before B and C, so if two
             ' variables hold the same number the earlier column wins.
             If Button1.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 1 Then GoTo Ret
+                If SentakuNo = 1 Then GoTo Retu1
                 If SentakuNoB = 1 Then GoTo Retu2
                 If SentakuNoC = 1 Then GoTo Retu3
                 ' No column variable matched, so the unsuffixed column's first list is the
                 ' default.
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button1.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 1 Then GoTo Reta
+                If SentakuNo2 = 1 Then GoTo Retu1a
                 If SentakuNo2B = 1 Then GoTo Retu2a
                 If SentakuNo2C = 1 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             ' This set has no default jump. Unmatched cases, an unrecognized BackColor, and a
-            ' ButtonNo outside 1 to 30 all drop out of the If chain and reach the Ret label
-            ' directly, so nothing may be placed between the End If and Ret.
+            ' ButtonNo outside 1 to 30 all drop out of the If chain and reach the Retu1 label
+            ' directly, so nothing may be placed between the End If and Retu1.
             If Button1.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 1 Then GoTo Retb
+                If SentakuNo3 = 1 Then GoTo Retu1b
                 If SentakuNo3B = 1 Then GoTo Retu2b
                 If SentakuNo3C = 1 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 2 Then
             If Button2.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 2 Then GoTo Ret
+                If SentakuNo = 2 Then GoTo Retu1
                 If SentakuNoB = 2 Then GoTo Retu2
                 If SentakuNoC = 2 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button2.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 2 Then GoTo Reta
+                If SentakuNo2 = 2 Then GoTo Retu1a
                 If SentakuNo2B = 2 Then GoTo Retu2a
                 If SentakuNo2C = 2 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button2.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 2 Then GoTo Retb
+                If SentakuNo3 = 2 Then GoTo Retu1b
                 If SentakuNo3B = 2 Then GoTo Retu2b
                 If SentakuNo3C = 2 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 3 Then
             If Button3.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 3 Then GoTo Ret
+                If SentakuNo = 3 Then GoTo Retu1
                 If SentakuNoB = 3 Then GoTo Retu2
                 If SentakuNoC = 3 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button3.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 3 Then GoTo Reta
+                If SentakuNo2 = 3 Then GoTo Retu1a
                 If SentakuNo2B = 3 Then GoTo Retu2a
                 If SentakuNo2C = 3 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button3.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 3 Then GoTo Retb
+                If SentakuNo3 = 3 Then GoTo Retu1b
                 If SentakuNo3B = 3 Then GoTo Retu2b
                 If SentakuNo3C = 3 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 4 Then
             If Button4.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 4 Then GoTo Ret
+                If SentakuNo = 4 Then GoTo Retu1
                 If SentakuNoB = 4 Then GoTo Retu2
                 If SentakuNoC = 4 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button4.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 4 Then GoTo Reta
+                If SentakuNo2 = 4 Then GoTo Retu1a
                 If SentakuNo2B = 4 Then GoTo Retu2a
                 If SentakuNo2C = 4 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button4.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 4 Then GoTo Retb
+                If SentakuNo3 = 4 Then GoTo Retu1b
                 If SentakuNo3B = 4 Then GoTo Retu2b
                 If SentakuNo3C = 4 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 5 Then
             If Button5.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 5 Then GoTo Ret
+                If SentakuNo = 5 Then GoTo Retu1
                 If SentakuNoB = 5 Then GoTo Retu2
                 If SentakuNoC = 5 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button5.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 5 Then GoTo Reta
+                If SentakuNo2 = 5 Then GoTo Retu1a
                 If SentakuNo2B = 5 Then GoTo Retu2a
                 If SentakuNo2C = 5 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button5.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 5 Then GoTo Retb
+                If SentakuNo3 = 5 Then GoTo Retu1b
                 If SentakuNo3B = 5 Then GoTo Retu2b
                 If SentakuNo3C = 5 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 6 Then
             If Button6.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 6 Then GoTo Ret
+                If SentakuNo = 6 Then GoTo Retu1
                 If SentakuNoB = 6 Then GoTo Retu2
                 If SentakuNoC = 6 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button6.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 6 Then GoTo Reta
+                If SentakuNo2 = 6 Then GoTo Retu1a
                 If SentakuNo2B = 6 Then GoTo Retu2a
                 If SentakuNo2C = 6 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button6.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 6 Then GoTo Retb
+                If SentakuNo3 = 6 Then GoTo Retu1b
                 If SentakuNo3B = 6 Then GoTo Retu2b
                 If SentakuNo3C = 6 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 7 Then
             If Button7.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 7 Then GoTo Ret
+                If SentakuNo = 7 Then GoTo Retu1
                 If SentakuNoB = 7 Then GoTo Retu2
                 If SentakuNoC = 7 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button7.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 7 Then GoTo Reta
+                If SentakuNo2 = 7 Then GoTo Retu1a
                 If SentakuNo2B = 7 Then GoTo Retu2a
                 If SentakuNo2C = 7 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button7.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 7 Then GoTo Retb
+                If SentakuNo3 = 7 Then GoTo Retu1b
                 If SentakuNo3B = 7 Then GoTo Retu2b
                 If SentakuNo3C = 7 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 8 Then
             If Button8.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 8 Then GoTo Ret
+                If SentakuNo = 8 Then GoTo Retu1
                 If SentakuNoB = 8 Then GoTo Retu2
                 If SentakuNoC = 8 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button8.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 8 Then GoTo Reta
+                If SentakuNo2 = 8 Then GoTo Retu1a
                 If SentakuNo2B = 8 Then GoTo Retu2a
                 If SentakuNo2C = 8 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button8.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 8 Then GoTo Retb
+                If SentakuNo3 = 8 Then GoTo Retu1b
                 If SentakuNo3B = 8 Then GoTo Retu2b
                 If SentakuNo3C = 8 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 9 Then
             If Button9.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 9 Then GoTo Ret
+                If SentakuNo = 9 Then GoTo Retu1
                 If SentakuNoB = 9 Then GoTo Retu2
                 If SentakuNoC = 9 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button9.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 9 Then GoTo Reta
+                If SentakuNo2 = 9 Then GoTo Retu1a
                 If SentakuNo2B = 9 Then GoTo Retu2a
                 If SentakuNo2C = 9 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button9.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 9 Then GoTo Retb
+                If SentakuNo3 = 9 Then GoTo Retu1b
                 If SentakuNo3B = 9 Then GoTo Retu2b
                 If SentakuNo3C = 9 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 10 Then
             If Button10.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 10 Then GoTo Ret
+                If SentakuNo = 10 Then GoTo Retu1
                 If SentakuNoB = 10 Then GoTo Retu2
                 If SentakuNoC = 10 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button10.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 10 Then GoTo Reta
+                If SentakuNo2 = 10 Then GoTo Retu1a
                 If SentakuNo2B = 10 Then GoTo Retu2a
                 If SentakuNo2C = 10 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button10.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 10 Then GoTo Retb
+                If SentakuNo3 = 10 Then GoTo Retu1b
                 If SentakuNo3B = 10 Then GoTo Retu2b
                 If SentakuNo3C = 10 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 11 Then
             If Button11.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 11 Then GoTo Ret
+                If SentakuNo = 11 Then GoTo Retu1
                 If SentakuNoB = 11 Then GoTo Retu2
                 If SentakuNoC = 11 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button11.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 11 Then GoTo Reta
+                If SentakuNo2 = 11 Then GoTo Retu1a
                 If SentakuNo2B = 11 Then GoTo Retu2a
                 If SentakuNo2C = 11 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button11.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 11 Then GoTo Retb
+                If SentakuNo3 = 11 Then GoTo Retu1b
                 If SentakuNo3B = 11 Then GoTo Retu2b
                 If SentakuNo3C = 11 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 12 Then
             If Button12.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 12 Then GoTo Ret
+                If SentakuNo = 12 Then GoTo Retu1
                 If SentakuNoB = 12 Then GoTo Retu2
                 If SentakuNoC = 12 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button12.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 12 Then GoTo Reta
+                If SentakuNo2 = 12 Then GoTo Retu1a
                 If SentakuNo2B = 12 Then GoTo Retu2a
                 If SentakuNo2C = 12 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button12.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 12 Then GoTo Retb
+                If SentakuNo3 = 12 Then GoTo Retu1b
                 If SentakuNo3B = 12 Then GoTo Retu2b
                 If SentakuNo3C = 12 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 13 Then
             If Button13.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 13 Then GoTo Ret
+                If SentakuNo = 13 Then GoTo Retu1
                 If SentakuNoB = 13 Then GoTo Retu2
                 If SentakuNoC = 13 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button13.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 13 Then GoTo Reta
+                If SentakuNo2 = 13 Then GoTo Retu1a
                 If SentakuNo2B = 13 Then GoTo Retu2a
                 If SentakuNo2C = 13 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button13.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 13 Then GoTo Retb
+                If SentakuNo3 = 13 Then GoTo Retu1b
                 If SentakuNo3B = 13 Then GoTo Retu2b
                 If SentakuNo3C = 13 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 14 Then
             If Button14.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 14 Then GoTo Ret
+                If SentakuNo = 14 Then GoTo Retu1
                 If SentakuNoB = 14 Then GoTo Retu2
                 If SentakuNoC = 14 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button14.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 14 Then GoTo Reta
+                If SentakuNo2 = 14 Then GoTo Retu1a
                 If SentakuNo2B = 14 Then GoTo Retu2a
                 If SentakuNo2C = 14 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button14.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 14 Then GoTo Retb
+                If SentakuNo3 = 14 Then GoTo Retu1b
                 If SentakuNo3B = 14 Then GoTo Retu2b
                 If SentakuNo3C = 14 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 15 Then
             If Button15.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 15 Then GoTo Ret
+                If SentakuNo = 15 Then GoTo Retu1
                 If SentakuNoB = 15 Then GoTo Retu2
                 If SentakuNoC = 15 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button15.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 15 Then GoTo Reta
+                If SentakuNo2 = 15 Then GoTo Retu1a
                 If SentakuNo2B = 15 Then GoTo Retu2a
                 If SentakuNo2C = 15 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button15.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 15 Then GoTo Retb
+                If SentakuNo3 = 15 Then GoTo Retu1b
                 If SentakuNo3B = 15 Then GoTo Retu2b
                 If SentakuNo3C = 15 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 16 Then
             If Button16.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 16 Then GoTo Ret
+                If SentakuNo = 16 Then GoTo Retu1
                 If SentakuNoB = 16 Then GoTo Retu2
                 If SentakuNoC = 16 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button16.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 16 Then GoTo Reta
+                If SentakuNo2 = 16 Then GoTo Retu1a
                 If SentakuNo2B = 16 Then GoTo Retu2a
                 If SentakuNo2C = 16 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button16.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 16 Then GoTo Retb
+                If SentakuNo3 = 16 Then GoTo Retu1b
                 If SentakuNo3B = 16 Then GoTo Retu2b
                 If SentakuNo3C = 16 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 17 Then
             If Button17.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 17 Then GoTo Ret
+                If SentakuNo = 17 Then GoTo Retu1
                 If SentakuNoB = 17 Then GoTo Retu2
                 If SentakuNoC = 17 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button17.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 17 Then GoTo Reta
+                If SentakuNo2 = 17 Then GoTo Retu1a
                 If SentakuNo2B = 17 Then GoTo Retu2a
                 If SentakuNo2C = 17 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button17.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 17 Then GoTo Retb
+                If SentakuNo3 = 17 Then GoTo Retu1b
                 If SentakuNo3B = 17 Then GoTo Retu2b
                 If SentakuNo3C = 17 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 18 Then
             If Button18.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 18 Then GoTo Ret
+                If SentakuNo = 18 Then GoTo Retu1
                 If SentakuNoB = 18 Then GoTo Retu2
                 If SentakuNoC = 18 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button18.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 18 Then GoTo Reta
+                If SentakuNo2 = 18 Then GoTo Retu1a
                 If SentakuNo2B = 18 Then GoTo Retu2a
                 If SentakuNo2C = 18 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button18.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 18 Then GoTo Retb
+                If SentakuNo3 = 18 Then GoTo Retu1b
                 If SentakuNo3B = 18 Then GoTo Retu2b
                 If SentakuNo3C = 18 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 19 Then
             If Button19.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 19 Then GoTo Ret
+                If SentakuNo = 19 Then GoTo Retu1
                 If SentakuNoB = 19 Then GoTo Retu2
                 If SentakuNoC = 19 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button19.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 19 Then GoTo Reta
+                If SentakuNo2 = 19 Then GoTo Retu1a
                 If SentakuNo2B = 19 Then GoTo Retu2a
                 If SentakuNo2C = 19 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button19.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 19 Then GoTo Retb
+                If SentakuNo3 = 19 Then GoTo Retu1b
                 If SentakuNo3B = 19 Then GoTo Retu2b
                 If SentakuNo3C = 19 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 20 Then
             If Button20.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 20 Then GoTo Ret
+                If SentakuNo = 20 Then GoTo Retu1
                 If SentakuNoB = 20 Then GoTo Retu2
                 If SentakuNoC = 20 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button20.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 20 Then GoTo Reta
+                If SentakuNo2 = 20 Then GoTo Retu1a
                 If SentakuNo2B = 20 Then GoTo Retu2a
                 If SentakuNo2C = 20 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button20.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 20 Then GoTo Retb
+                If SentakuNo3 = 20 Then GoTo Retu1b
                 If SentakuNo3B = 20 Then GoTo Retu2b
                 If SentakuNo3C = 20 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 21 Then
             If Button21.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 21 Then GoTo Ret
+                If SentakuNo = 21 Then GoTo Retu1
                 If SentakuNoB = 21 Then GoTo Retu2
                 If SentakuNoC = 21 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button21.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 21 Then GoTo Reta
+                If SentakuNo2 = 21 Then GoTo Retu1a
                 If SentakuNo2B = 21 Then GoTo Retu2a
                 If SentakuNo2C = 21 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button21.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 21 Then GoTo Retb
+                If SentakuNo3 = 21 Then GoTo Retu1b
                 If SentakuNo3B = 21 Then GoTo Retu2b
                 If SentakuNo3C = 21 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 22 Then
             If Button22.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 22 Then GoTo Ret
+                If SentakuNo = 22 Then GoTo Retu1
                 If SentakuNoB = 22 Then GoTo Retu2
                 If SentakuNoC = 22 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button22.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 22 Then GoTo Reta
+                If SentakuNo2 = 22 Then GoTo Retu1a
                 If SentakuNo2B = 22 Then GoTo Retu2a
                 If SentakuNo2C = 22 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button22.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 22 Then GoTo Retb
+                If SentakuNo3 = 22 Then GoTo Retu1b
                 If SentakuNo3B = 22 Then GoTo Retu2b
                 If SentakuNo3C = 22 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 23 Then
             If Button23.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 23 Then GoTo Ret
+                If SentakuNo = 23 Then GoTo Retu1
                 If SentakuNoB = 23 Then GoTo Retu2
                 If SentakuNoC = 23 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button23.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 23 Then GoTo Reta
+                If SentakuNo2 = 23 Then GoTo Retu1a
                 If SentakuNo2B = 23 Then GoTo Retu2a
                 If SentakuNo2C = 23 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button23.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 23 Then GoTo Retb
+                If SentakuNo3 = 23 Then GoTo Retu1b
                 If SentakuNo3B = 23 Then GoTo Retu2b
                 If SentakuNo3C = 23 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 24 Then
             If Button24.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 24 Then GoTo Ret
+                If SentakuNo = 24 Then GoTo Retu1
                 If SentakuNoB = 24 Then GoTo Retu2
                 If SentakuNoC = 24 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button24.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 24 Then GoTo Reta
+                If SentakuNo2 = 24 Then GoTo Retu1a
                 If SentakuNo2B = 24 Then GoTo Retu2a
                 If SentakuNo2C = 24 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button24.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 24 Then GoTo Retb
+                If SentakuNo3 = 24 Then GoTo Retu1b
                 If SentakuNo3B = 24 Then GoTo Retu2b
                 If SentakuNo3C = 24 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 25 Then
             If Button25.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 25 Then GoTo Ret
+                If SentakuNo = 25 Then GoTo Retu1
                 If SentakuNoB = 25 Then GoTo Retu2
                 If SentakuNoC = 25 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button25.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 25 Then GoTo Reta
+                If SentakuNo2 = 25 Then GoTo Retu1a
                 If SentakuNo2B = 25 Then GoTo Retu2a
                 If SentakuNo2C = 25 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button25.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 25 Then GoTo Retb
+                If SentakuNo3 = 25 Then GoTo Retu1b
                 If SentakuNo3B = 25 Then GoTo Retu2b
                 If SentakuNo3C = 25 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 26 Then
             If Button26.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 26 Then GoTo Ret
+                If SentakuNo = 26 Then GoTo Retu1
                 If SentakuNoB = 26 Then GoTo Retu2
                 If SentakuNoC = 26 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button26.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 26 Then GoTo Reta
+                If SentakuNo2 = 26 Then GoTo Retu1a
                 If SentakuNo2B = 26 Then GoTo Retu2a
                 If SentakuNo2C = 26 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button26.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 26 Then GoTo Retb
+                If SentakuNo3 = 26 Then GoTo Retu1b
                 If SentakuNo3B = 26 Then GoTo Retu2b
                 If SentakuNo3C = 26 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 27 Then
             If Button27.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 27 Then GoTo Ret
+                If SentakuNo = 27 Then GoTo Retu1
                 If SentakuNoB = 27 Then GoTo Retu2
                 If SentakuNoC = 27 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button27.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 27 Then GoTo Reta
+                If SentakuNo2 = 27 Then GoTo Retu1a
                 If SentakuNo2B = 27 Then GoTo Retu2a
                 If SentakuNo2C = 27 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button27.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 27 Then GoTo Retb
+                If SentakuNo3 = 27 Then GoTo Retu1b
                 If SentakuNo3B = 27 Then GoTo Retu2b
                 If SentakuNo3C = 27 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 28 Then
             If Button28.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 28 Then GoTo Ret
+                If SentakuNo = 28 Then GoTo Retu1
                 If SentakuNoB = 28 Then GoTo Retu2
                 If SentakuNoC = 28 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button28.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 28 Then GoTo Reta
+                If SentakuNo2 = 28 Then GoTo Retu1a
                 If SentakuNo2B = 28 Then GoTo Retu2a
                 If SentakuNo2C = 28 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button28.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 28 Then GoTo Retb
+                If SentakuNo3 = 28 Then GoTo Retu1b
                 If SentakuNo3B = 28 Then GoTo Retu2b
                 If SentakuNo3C = 28 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 29 Then
             If Button29.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 29 Then GoTo Ret
+                If SentakuNo = 29 Then GoTo Retu1
                 If SentakuNoB = 29 Then GoTo Retu2
                 If SentakuNoC = 29 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button29.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 29 Then GoTo Reta
+                If SentakuNo2 = 29 Then GoTo Retu1a
                 If SentakuNo2B = 29 Then GoTo Retu2a
                 If SentakuNo2C = 29 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button29.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 29 Then GoTo Retb
+                If SentakuNo3 = 29 Then GoTo Retu1b
                 If SentakuNo3B = 29 Then GoTo Retu2b
                 If SentakuNo3C = 29 Then GoTo Retu3b
             End If
 
         ElseIf ButtonNo = 30 Then
             If Button30.BackColor = Color.FromArgb(230, 255, 255) Then
-                If SentakuNo = 30 Then GoTo Ret
+                If SentakuNo = 30 Then GoTo Retu1
                 If SentakuNoB = 30 Then GoTo Retu2
                 If SentakuNoC = 30 Then GoTo Retu3
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button30.BackColor = Color.FromArgb(255, 240, 240) Then
-                If SentakuNo2 = 30 Then GoTo Reta
+                If SentakuNo2 = 30 Then GoTo Retu1a
                 If SentakuNo2B = 30 Then GoTo Retu2a
                 If SentakuNo2C = 30 Then GoTo Retu3a
-                GoTo Ret
+                GoTo Retu1
             End If
             If Button30.BackColor = Color.FromArgb(255, 255, 220) Then
-                If SentakuNo3 = 30 Then GoTo Retb
+                If SentakuNo3 = 30 Then GoTo Retu1b
                 If SentakuNo3B = 30 Then GoTo Retu2b
                 If SentakuNo3C = 30 Then GoTo Retu3b
             End If
@@ -594,7 +594,7 @@ Partial Public Class tangoetcForm
         End If
 
 ' Toggles List複選択１ in the unsuffixed column; this is also where every unmatched case lands.
-Ret:
+Retu1:
 
         ' Only JisyoDan values 2 and 3 change the layout; any other value just resets the scroll
         ' position below.
@@ -667,7 +667,7 @@ Ret:
 
         End If
 
-Ret2:
+Retu1_2:
         ' Every toggle scrolls the affected list back to its first item.
         List複選択１.TopIndex = 0
 
@@ -677,7 +677,7 @@ Ret2:
 
 
 ' Toggles List複選択２ in the unsuffixed column by moving it up into List複選択１'s position.
-Reta:
+Retu1a:
 
         If JisyoDan = 2 Then
             ' List複選択１ was expanded, so its height is restored from FromH1 (saved when it
@@ -746,14 +746,14 @@ Reta:
 
         End If
 
-Ret3:
+Retu1_3:
         List複選択２.TopIndex = 0
 
         Exit Sub
 
 
 ' Toggles List複選択３ in the unsuffixed column.
-Retb:
+Retu1b:
         ' With two lists per column nothing is moved here; only the TopIndex line runs.
         If JisyoDan = 2 Then
         ElseIf JisyoDan = 3 Then
@@ -791,13 +791,13 @@ Retb:
             End If
 
         End If
-Ret4:
+Retu1_4:
         List複選択３.TopIndex = 0
 
         Exit Sub
 
 
-' Same toggle as Ret for the B column. It uses FromT2/FromH2 and Retu2HyojiChk so the B column
+' Same toggle as Retu1 for the B column. It uses FromT2/FromH2 and Retu2HyojiChk so the B column
 ' expands and restores independently of the other columns.
 Retu2:
         If JisyoDan = 2 Then
@@ -858,7 +858,7 @@ Retu2_2:
         Exit Sub
 
 
-' Moves List複選択２B up into list １B's place. Like Reta, the Top must be saved before it is
+' Moves List複選択２B up into list １B's place. Like Retu1a, the Top must be saved before it is
 ' overwritten.
 Retu2a:
 
@@ -969,7 +969,7 @@ Retu2_4:
         Exit Sub
 
 
-' Same toggle as Ret for the C column, with its own FromT3/FromH3 and Retu3HyojiChk.
+' Same toggle as Retu1 for the C column, with its own FromT3/FromH3 and Retu3HyojiChk.
 Retu3:
         If JisyoDan = 2 Then
             If List複選択２C.Visible = False Then
